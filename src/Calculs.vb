@@ -5,9 +5,9 @@ Module Calculs
     ''' </summary>
     Public Sub coefficients()
 
-        Dim A As Single
-        Dim B As Single
-        Dim C As Single
+        Dim DimJante As Single
+        Dim HauteurPneu As Single
+        Dim LargeurPneu As Single
 
         ' Must stay before the gear selection below, whose last branch relies on this zero to pick
         ' gear 6 when none of gears 1 to 5 is checked.
@@ -17,25 +17,26 @@ Module Calculs
         ' Conversion of the text follows the current culture, so the decimal separator typed must
         ' match it.
         If IsNumeric(FrmRapport.TextDimJante.Text) = False Then
-            A = 1
+            DimJante = 1
         Else
-            A = FrmRapport.TextDimJante.Text
+            DimJante = FrmRapport.TextDimJante.Text
         End If
 
         If IsNumeric(FrmRapport.TextHauteurPneu.Text) = False Then
-            B = 1
+            HauteurPneu = 1
         Else
-            B = FrmRapport.TextHauteurPneu.Text
+            HauteurPneu = FrmRapport.TextHauteurPneu.Text
         End If
 
         If IsNumeric(FrmRapport.TextLargeurPneu.Text) = False Then
-            C = 1
+            LargeurPneu = 1
         Else
-            C = FrmRapport.TextLargeurPneu.Text
+            LargeurPneu = FrmRapport.TextLargeurPneu.Text
         End If
 
-        ' Example: A = 15, C = 195, B = 65 gives 0.381 + 0.2535 = 0.6345, times 3.14159 ≈ 1.993.
-        FrmRapport.Circonference = ((A * 2.54 / 100) + 2 * (C / 1000) * B / 100) * 3.14159
+        ' Example: DimJante = 15, LargeurPneu = 195, HauteurPneu = 65 gives 0.381 + 0.2535 = 0.6345,
+        ' times 3.14159 ≈ 1.993.
+        FrmRapport.Circonference = ((DimJante * 2.54 / 100) + 2 * (LargeurPneu / 1000) * HauteurPneu / 100) * 3.14159
 
         If IsNumeric(FrmRapport.Primaire1.Text) And IsNumeric(FrmRapport.Primaire2.Text) Then
             FrmRapport.RapportPrimaire = FrmRapport.Primaire1.Text / FrmRapport.Primaire2.Text
