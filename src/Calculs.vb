@@ -57,7 +57,7 @@ Module Calculs
         End If
 
         If IsNumeric(FrmRapport.Vitesse21.Text) And IsNumeric(FrmRapport.Vitesse22.Text) Then
-            FrmRapport.RapportVitesse2 = FrmRapport.Vitesse21.Text() / FrmRapport.Vitesse22.Text()
+            FrmRapport.RapportVitesse2 = FrmRapport.Vitesse21.Text / FrmRapport.Vitesse22.Text
         Else
             FrmRapport.RapportVitesse2 = 1
         End If
@@ -86,19 +86,19 @@ Module Calculs
             FrmRapport.RapportVitesse6 = 1
         End If
 
-        If FrmRapport.OptionVitesse1.Checked() = True Then
+        If FrmRapport.OptionVitesse1.Checked = True Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse1
-        ElseIf FrmRapport.OptionVitesse2.Checked() = True Then
+        ElseIf FrmRapport.OptionVitesse2.Checked = True Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse2
-        ElseIf FrmRapport.OptionVitesse3.Checked() = True Then
+        ElseIf FrmRapport.OptionVitesse3.Checked = True Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse3
-        ElseIf FrmRapport.OptionVitesse4.Checked() = True Then
+        ElseIf FrmRapport.OptionVitesse4.Checked = True Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse4
-        ElseIf FrmRapport.OptionVitesse5.Checked() = True Then
+        ElseIf FrmRapport.OptionVitesse5.Checked = True Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse5
-        ElseIf FrmRapport.OptionVitesse6.Checked() = True Or FrmRapport.RapportVitesse = 0 Then
+        ElseIf FrmRapport.OptionVitesse6.Checked = True Or FrmRapport.RapportVitesse = 0 Then
             FrmRapport.RapportVitesse = FrmRapport.RapportVitesse6
-            FrmRapport.OptionVitesse6.Checked() = True
+            FrmRapport.OptionVitesse6.Checked = True
         End If
 
         If IsNumeric(FrmRapport.TextRegime.Text) Then
