@@ -120,9 +120,7 @@ Public Class CachedCrystalReport1
     End Function
     
     Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
-        Dim key As String
-        key = Nothing
         'Default key will be used
-        Return key
+        Return Nothing
     End Function
 End Class
